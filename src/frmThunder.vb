@@ -20,10 +20,8 @@ Public Class frmThunder
         ''判断限制下载线程数
         Dim iLimit As Integer = IIf(chkOnlyFromOrigin.Checked = True, 1, 0)
         ''判断原始地址线程数量
-        Dim iThreadCount As Integer = CInt(txtOriginThreadCounts.Text)
-        ' -1 replaces the typed count, but the text is still converted first, so non-numeric input
-        ' throws even then.
-        If chkDefault.Checked = True Then iThreadCount = -1
+        Dim iThreadCount As Integer = -1
+        If chkDefault.Checked = False Then iThreadCount = CInt(txtOriginThreadCounts.Text)
         '检查并添加任务到讯雷引擎
         ThunderEng.AddTask(txtURL.Text, txtSaveAsFileName.Text, txtSaveDir.Text, txtComment.Text, txtReferencePage.Text, _iStartMode, iLimit, iThreadCount)
 
