@@ -59,9 +59,8 @@ Public Class frmThunder
             lblFilename.Text = String.Format(lblFilename.Tag, strFilename)
 
             Dim strPercent As String = ThunderEng.GetTaskInfo(txtURL.Text, "Percent")
-            ' Keeps only the first three characters, so "100.00" shows as "100". A value shorter
-            ' than three characters throws, and the Catch skips this update.
-            lblProgress.Text = String.Format(lblProgress.Tag, strPercent.Remove(3, Len(strPercent) - 3))
+            ' Shows the percent without its decimals, so "5.23" shows as "5" and "100.00" as "100".
+            lblProgress.Text = String.Format(lblProgress.Tag, Int(Val(strPercent)))
         Catch ex As Exception
         End Try
     End Sub

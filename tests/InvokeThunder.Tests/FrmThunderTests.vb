@@ -58,6 +58,30 @@ Public Class FrmThunderTests
     End Sub
 
     <Fact>
+    Public Sub UnfinishedTaskShowsPercentWithoutDecimals()
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Using listener As New Net.HttpListener
+            listener.Prefixes.Add("http://localhost:" & port & "/")
+            listener.Start()
+            listener.BeginGetContext(Sub(result)
+                                         Dim response As Net.HttpListenerResponse = listener.EndGetContext(result).Response
+                                         response.ContentLength64 = 10000
+                                         response.OutputStream.Write(New Byte(522) {}, 0, 523)
+                                         response.OutputStream.Flush()
+                                     End Sub, Nothing)
+            _form.Show()
+            _form.txtURL.Text = "http://localhost:" & port & "/source.bin"
+            _form.txtSaveDir.Text = _dir
+            _form.btnStartDown.PerformClick()
+            WaitFor(Function() _form.lblDownedSize.Text = "已下载大小:0.51KB", 10)
+            Assert.Equal("下载进度:5%", _form.lblProgress.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ManualTaskStaysWaiting()
         _form.radMaual.PerformClick()
         StartDownload(3000)
